@@ -1,0 +1,98 @@
+Imports System.IO
+
+''' <summary>
+''' Each test runs in a new game folder, the current directory, that holds the recorder stand-in
+''' under the names of the programs the launcher starts there. The windows a test leaves open are
+''' closed after it.
+''' </summary>
+Public MustInherit Class Spieltest
+    Implements IDisposable
+
+    Protected ReadOnly Ordner As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+
+    ''' <summary>Reads and writes Einstellungen.ini through a dialog's own INI functions.</summary>
+    Protected ReadOnly Ini As New Kampagne
+
+    Sub New()
+        Directory.CreateDirectory(Ordner)
+        Environment.CurrentDirectory = Ordner
+        For Each Name In {"lotrbfme2ep1.exe", "uninstalleredain.exe"}
+            Recorder(Name)
+        Next
+    End Sub
+
+    Protected Shared Sub Recorder(ByVal Ziel As String)
+        File.Copy(Path.Combine(Path.GetDirectoryName(GetType(Spieltest).Assembly.Location), "Recorder.exe"), Ziel)
+    End Sub
+
+    Protected Function Einstellung(ByVal Abschnitt As String, ByVal Schluessel As String) As String
+        Return Ini.INI_ReadValueFromFile(Abschnitt, Schluessel, "", ".\Einstellungen.ini")
+    End Function
+
+    Protected Sub Setze(ByVal Abschnitt As String, ByVal Schluessel As String, ByVal Wert As String)
+        Ini.INI_WriteValueToFile(Abschnitt, Schluessel, Wert, ".\Einstellungen.ini")
+    End Sub
+
+    ''' <summary>The recorder's lines: program path, arguments and working folder, tab-separated.</summary>
+    Protected Shared Function Aufrufe() As String()
+        If Not File.Exists("aufrufe.log") Then Return New String() {}
+        Return File.ReadAllLines("aufrufe.log")
+    End Function
+
+    ''' <summary>The main window as the program creates it, shown.</summary>
+    Protected Shared Function Hauptfenster() As Form1
+        Programm.Forms.Form1.Show()
+        Return Programm.Forms.Form1
+    End Function
+
+    Protected Shared Sub WarteBis(ByVal Bedingung As Func(Of Boolean))
+        Dim Ende = Date.Now.AddSeconds(30)
+        Do Until Bedingung() OrElse Date.Now > Ende
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Assert.True(Bedingung())
+    End Sub
+
+    ''' <summary>
+    ''' Answers each message box and InputBox that opens while Aktion runs, the InputBox with
+    ''' Eingabe, and returns their captions in order.
+    ''' </summary>
+    Protected Shared Function Beantwortet(ByVal Aktion As Action, Optional ByVal Eingabe As String = "") As List(Of String)
+        Dim Titel As New List(Of String)
+        Dim Uhr As New Timer With {.Interval = 50}
+        AddHandler Uhr.Tick, Sub()
+                                 Dim Dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(F) F.Modal)
+                                 If Dialog Is Nothing Then Return
+                                 Titel.Add(Dialog.Text)
+                                 For Each Feld In Dialog.Controls.OfType(Of TextBox)()
+                                     Feld.Text = Eingabe
+                                 Next
+                                 Dialog.Controls.OfType(Of Button)().First(Function(B) B.Text = "OK").PerformClick()
+                             End Sub
+        Uhr.Start()
+        Try
+            Aktion()
+        Finally
+            Uhr.Dispose()
+        End Try
+        Return Titel
+    End Function
+
+    ''' <summary>Runs Aktion while the stand-in hosts' names do not resolve.</summary>
+    Protected Shared Sub Offline(ByVal Aktion As Action)
+        Dim Hosts = File.ReadAllText("/etc/hosts")
+        File.WriteAllLines("/etc/hosts", Hosts.Split(ChrW(10)).Where(Function(Zeile) Not Zeile.Contains(".example")))
+        Try
+            Aktion()
+        Finally
+            File.WriteAllText("/etc/hosts", Hosts)
+        End Try
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each Fenster In Application.OpenForms.Cast(Of Form)().ToList()
+            Fenster.Dispose()
+        Next
+    End Sub
+End Class
