@@ -55,28 +55,29 @@ Public MustInherit Class Spieltest
     End Sub
 
     ''' <summary>
-    ''' Answers each message box and InputBox that opens while Aktion runs, the InputBox with
-    ''' Eingabe, and returns their captions in order.
+    ''' Every message box and InputBox that opens is answered with OK, the InputBox with Eingabe,
+    ''' and its caption kept, so that no test waits on a dialog.
     ''' </summary>
-    Protected Shared Function Beantwortet(ByVal Aktion As Action, Optional ByVal Eingabe As String = "") As List(Of String)
-        Dim Titel As New List(Of String)
-        Dim Uhr As New Timer With {.Interval = 50}
-        AddHandler Uhr.Tick, Sub()
-                                 Dim Dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(F) F.Modal)
-                                 If Dialog Is Nothing Then Return
-                                 Titel.Add(Dialog.Text)
-                                 For Each Feld In Dialog.Controls.OfType(Of TextBox)()
-                                     Feld.Text = Eingabe
-                                 Next
-                                 Dialog.Controls.OfType(Of Button)().First(Function(B) B.Text = "OK").PerformClick()
-                             End Sub
-        Uhr.Start()
-        Try
-            Aktion()
-        Finally
-            Uhr.Dispose()
-        End Try
-        Return Titel
+    Private WithEvents Uhr As New Timer With {.Interval = 50, .Enabled = True}
+    Private ReadOnly Dialoge As New List(Of String)
+    Private Eingabe As String = ""
+
+    Private Sub Uhr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Uhr.Tick
+        Dim Dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(F) F.Modal)
+        If Dialog Is Nothing Then Return
+        Dialoge.Add(Dialog.Text)
+        For Each Feld In Dialog.Controls.OfType(Of TextBox)()
+            Feld.Text = Eingabe
+        Next
+        Dialog.Controls.OfType(Of Button)().First(Function(B) B.Text = "OK").PerformClick()
+    End Sub
+
+    ''' <summary>The captions of the dialogs that opened while Aktion ran.</summary>
+    Protected Function Beantwortet(ByVal Aktion As Action, Optional ByVal Eingabe As String = "") As List(Of String)
+        Me.Eingabe = Eingabe
+        Dim Vorher = Dialoge.Count
+        Aktion()
+        Return Dialoge.Skip(Vorher).ToList()
     End Function
 
     ''' <summary>Runs Aktion while the stand-in hosts' names do not resolve.</summary>
@@ -91,6 +92,7 @@ Public MustInherit Class Spieltest
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Uhr.Dispose()
         For Each Fenster In Application.OpenForms.Cast(Of Form)().ToList()
             Fenster.Dispose()
         Next
