@@ -47,9 +47,12 @@ Public Class MultiplayerTests
         Dim Mehrspieler = Seite()
         WarteBis(Function() Mehrspieler.Label2.Text.StartsWith("User"))
         Assert.Matches("^User im Tunngle Netzwerk: \d+$", Mehrspieler.Label2.Text)
+        Dim Datei = Path.Combine(Application.StartupPath, "Downloads", "UserOnline.txt")
+        Dim Zahl = File.ReadAllText(Datei)
         Programm.Forms.Form1.Close()
 
         Offline(Sub() Mehrspieler = Seite())
         Assert.Equal("Spieler im Tunngle Netzwerk: ", Mehrspieler.Label2.Text)
+        Assert.Equal(Zahl, File.ReadAllText(Datei))
     End Sub
 End Class
