@@ -146,7 +146,7 @@ Partial Class Form1
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(170, 30)
         Me.Button8.TabIndex = 6
-        Me.Button8.Text = "Edain aktivieren"
+        Me.Button8.Text = "Mod aktivieren"
         Me.Button8.UseVisualStyleBackColor = False
         '
         'Button9
@@ -161,7 +161,7 @@ Partial Class Form1
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(170, 30)
         Me.Button9.TabIndex = 7
-        Me.Button9.Text = "Edain deaktivieren"
+        Me.Button9.Text = "Mod deaktivieren"
         Me.Button9.UseVisualStyleBackColor = False
         '
         'Button10
@@ -198,7 +198,7 @@ Partial Class Form1
         Me.MaximizeBox = False
         Me.Name = "Form1"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "Edain Mod"
+        Me.Text = "Mod-Launcher"
         Me.ResumeLayout(False)
 
     End Sub
