@@ -49,7 +49,11 @@ Public Class Updater
 
     Private Sub WebC_DownloadFileCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles WebC.DownloadFileCompleted
 
-
+        ' A failed download is not run; the message is the one for an unreachable server.
+        If e.Error IsNot Nothing Then
+            MsgBox("Es konnte keine Verbindung zum Server hergestellt werden")
+            Exit Sub
+        End If
         Shell(Application.StartupPath & "\Downloads\edainswitcherinstaller.exe")
         Form1.Close()
         Close()
@@ -70,9 +74,15 @@ Public Class Updater
 
         If PingErgebnis = True Then
 
-            While Edainversion = 0 OrElse Switchversion = 0
+            ' Read once: a version missing from the list stays 0 and counts as no update.
+            If Edainversion = 0 OrElse Switchversion = 0 Then
                 Dim MyXmlDocument As New XmlDocument()
-                MyXmlDocument.Load("http://updateserver.example/updates/edain2/switcher/edswitcher.xml")
+                ' A failed request or unreadable list counts as no connection.
+                Try
+                    MyXmlDocument.Load("http://updateserver.example/updates/edain2/switcher/edswitcher.xml")
+                Catch
+                    PingErgebnis = False
+                End Try
                 Dim MyXmlNodeReader As New XmlNodeReader(MyXmlDocument)
                 While MyXmlNodeReader.Read
                     If MyXmlNodeReader.GetAttribute("version") = "edain" Then
@@ -83,7 +93,7 @@ Public Class Updater
                         Switchversion = MyXmlNodeReader.GetAttribute("AktuelleVersionSwitcher")
                     End If
                 End While
-            End While
+            End If
 
         End If
 
@@ -91,8 +101,8 @@ Public Class Updater
             MsgBox("Es konnte keine Verbindung zum Server hergestellt werden")
             Close()
         End If
-        Dim SwitchversionAktuell As Integer = INI_ReadValueFromFile("Switcher", "AktuelleVersion", "", ".\Einstellungen.ini")
-        Dim EdainversionAktuell As Integer = INI_ReadValueFromFile("Edain", "AktuelleVersion", "", ".\Einstellungen.ini")
+        Dim SwitchversionAktuell As Integer = INI_ReadValueFromFile("Switcher", "AktuelleVersion", "0", ".\Einstellungen.ini")
+        Dim EdainversionAktuell As Integer = INI_ReadValueFromFile("Edain", "AktuelleVersion", "0", ".\Einstellungen.ini")
 
         If EdainversionAktuell < Edainversion Then
             MsgBox("Es ist ein Update für die Edain Mod verfügbar")

@@ -91,6 +91,24 @@ Public MustInherit Class Spieltest
         End Try
     End Sub
 
+    ''' <summary>Lets the windows work for two seconds, long enough for a stand-in download to end.</summary>
+    Protected Shared Sub Pause()
+        Dim Ende = Date.Now.AddSeconds(2)
+        WarteBis(Function() Date.Now > Ende)
+    End Sub
+
+    ''' <summary>Runs Aktion while the web stand-in serves Inhalt as Datei, or nothing when Inhalt is Nothing.</summary>
+    Protected Shared Sub Serviert(ByVal Datei As String, ByVal Inhalt As String, ByVal Aktion As Action)
+        Dim Pfad = Path.Combine(Path.GetDirectoryName(GetType(Spieltest).Assembly.Location), "..", "..", "..", "..", "stubs", "web", Datei)
+        Dim Vorher = File.ReadAllBytes(Pfad)
+        If Inhalt Is Nothing Then File.Delete(Pfad) Else File.WriteAllText(Pfad, Inhalt)
+        Try
+            Aktion()
+        Finally
+            File.WriteAllBytes(Pfad, Vorher)
+        End Try
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Uhr.Dispose()
         For Each Fenster In Application.OpenForms.Cast(Of Form)().ToList()

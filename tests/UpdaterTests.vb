@@ -5,11 +5,12 @@ Public Class UpdaterTests
     Inherits Spieltest
 
     ''' <summary>
-    ''' Opens the Updater with the given launcher version installed. The installed mod version is
-    ''' above the server's, because a newer one opens a web page, which Mono cannot.
+    ''' Opens the Updater with the given launcher version installed, or none stored when Nothing. The
+    ''' installed mod version is above the server's, because a newer one opens a web page, which Mono
+    ''' cannot.
     ''' </summary>
     Private Function Updater(ByVal Launcherversion As String) As Updater
-        Setze("Switcher", "AktuelleVersion", Launcherversion)
+        If Launcherversion IsNot Nothing Then Setze("Switcher", "AktuelleVersion", Launcherversion)
         Setze("Edain", "AktuelleVersion", "1000")
         Dim Fenster = Programm.Forms.Updater
         Hauptfenster().Button7.PerformClick()
@@ -18,7 +19,11 @@ Public Class UpdaterTests
 
     <Fact>
     Sub Pruefen_bleibt_nur_bei_neuerem_Launcher_offen_und_meldet_fehlende_Verbindung()
-        Dim Fenster = Updater("1")
+        Dim Fenster = Updater(Nothing)
+        Assert.True(Fenster.Visible)
+        Fenster.Close()
+
+        Fenster = Updater("1")
         Assert.True(Fenster.Visible)
         Fenster.Close()
 
@@ -26,13 +31,27 @@ Public Class UpdaterTests
 
         Assert.Single(Beantwortet(Sub() Offline(Sub() Fenster = Updater("1"))))
         Assert.True(Fenster.IsDisposed)
+
+        Dim Liste = "updates/edain2/switcher/edswitcher.xml"
+        Serviert(Liste, "<versionen><datei version=""edain"" AktuelleVersionEdain=""1"" /></versionen>", Sub() Assert.True(Updater("1").IsDisposed))
+        Assert.Single(Beantwortet(Sub() Serviert(Liste, "<versionen>", Sub() Fenster = Updater("1"))))
+        Assert.True(Fenster.IsDisposed)
     End Sub
 
     <Fact>
-    Sub Update_laedt_den_Installer_mit_Fortschritt_startet_ihn_und_beendet_das_Programm()
+    Sub Update_laedt_den_Installer_mit_Fortschritt_startet_ihn_und_beendet_das_Programm_nur_wenn_er_ankam()
         Dim Installer = Application.StartupPath & "\Downloads\edainswitcherinstaller.exe"
-        File.Delete(Installer.Replace("\", "/"))
         Dim Fenster = Updater("1")
+        Assert.Single(Beantwortet(Sub() Serviert("updates/edain2/switcher/edainswitcherinstaller.exe", Nothing, Sub()
+            Fenster.Button1.PerformClick()
+            Pause()
+        End Sub)))
+        Assert.Empty(Aufrufe())
+        Assert.True(Fenster.Visible)
+        Fenster.Close()
+
+        File.Delete(Installer.Replace("\", "/"))
+        Fenster = Updater("1")
         Dim Haupt = Programm.Forms.Form1
         Fenster.Button1.PerformClick()
         WarteBis(Function() Aufrufe().Length = 1)
