@@ -74,10 +74,12 @@ Public Class Mutiplayer
     ''' <summary>
     ''' This runs on the UI thread because the download was started there, so Label2 can be set
     ''' directly.
+    ''' A failed download leaves Label2 with its designer text, as when offline.
     ''' </summary>
     Private Sub WebC_DownloadFileCompleted(ByVal sender As Object, _
                                                ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles WebC.DownloadFileCompleted
 
+        If e.Error IsNot Nothing Then Exit Sub
         Dim Count As String = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\" & "Downloads" & "\" & "UserOnline.txt")
 
         Label2.Text = "User im Tunngle Netzwerk: " & Count

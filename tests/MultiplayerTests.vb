@@ -43,7 +43,7 @@ Public Class MultiplayerTests
     End Sub
 
     <Fact>
-    Sub Spielerzahl_kommt_von_der_Fanseite_und_fehlt_ohne_Verbindung()
+    Sub Spielerzahl_kommt_von_der_Fanseite_und_fehlt_ohne_Verbindung_oder_Datei()
         Dim Mehrspieler = Seite()
         WarteBis(Function() Mehrspieler.Label2.Text.StartsWith("User"))
         Assert.Matches("^User im Tunngle Netzwerk: \d+$", Mehrspieler.Label2.Text)
@@ -54,5 +54,12 @@ Public Class MultiplayerTests
         Offline(Sub() Mehrspieler = Seite())
         Assert.Equal("Spieler im Tunngle Netzwerk: ", Mehrspieler.Label2.Text)
         Assert.Equal(Zahl, File.ReadAllText(Datei))
+        Programm.Forms.Form1.Close()
+
+        Serviert("php/tunngle.txt", Nothing, Sub()
+            Mehrspieler = Seite()
+            Pause()
+        End Sub)
+        Assert.Equal("Spieler im Tunngle Netzwerk: ", Mehrspieler.Label2.Text)
     End Sub
 End Class
