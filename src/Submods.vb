@@ -37,6 +37,8 @@ Public Class Submods
     End Function
 
     Private Sub Submods_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The stored choice is read first, because ticking a box below already writes Submod.
+        Dim Submod As String = INI_ReadValueFromFile("starter", "Submod", "", ".\Einstellungen.ini")
         ' A pack counts as installed whether active (.big) or switched off (.bak); only a pack
         ' with neither file offers the download. Paths are relative to the current working
         ' directory.
@@ -63,13 +65,13 @@ Public Class Submods
         If System.IO.File.Exists(".\Einstellungen.ini") Then
             ' Option Compare Text makes these comparisons case-insensitive, so "Heroes" also
             ' matches.
-            If INI_ReadValueFromFile("starter", "Submod", "", ".\Einstellungen.ini") = "none" Then
+            If Submod = "none" Then
                 CheckBox1.Checked = False
                 CheckBox2.Checked = False
-            ElseIf INI_ReadValueFromFile("starter", "Submod", "", ".\Einstellungen.ini") = "heroes" Then
+            ElseIf Submod = "heroes" Then
                 CheckBox2.Checked = True
                 CheckBox1.Checked = False
-            ElseIf INI_ReadValueFromFile("starter", "Submod", "", ".\Einstellungen.ini") = "istari" Then
+            ElseIf Submod = "istari" Then
                 CheckBox1.Checked = True
                 CheckBox2.Checked = False
             End If
@@ -83,18 +85,19 @@ Public Class Submods
             CheckBox2.Checked = False
             INI_WriteValueToFile("starter", "Submod", "istari", ".\Einstellungen.ini")
             ' The .bak is only renamed back while aktoderdeakt is "edain"; otherwise only the
-            ' choice is stored. Rename throws if the target name already exists.
-            If System.IO.File.Exists("_____Istari-Submod1.0.2_b_Edain-Mod.big.bak") And INI_ReadValueFromFile("starter", "aktoderdeakt", "", ".\Einstellungen.ini") = "edain" Then
+            ' choice is stored. An active pack file already there is kept, and switching a pack
+            ' off replaces an older .bak.
+            If System.IO.File.Exists("_____Istari-Submod1.0.2_b_Edain-Mod.big.bak") And INI_ReadValueFromFile("starter", "aktoderdeakt", "", ".\Einstellungen.ini") = "edain" And Not System.IO.File.Exists("_____Istari-Submod1.0.2_b_Edain-Mod.big") Then
                 Rename("_____Istari-Submod1.0.2_b_Edain-Mod.big.bak", "_____Istari-Submod1.0.2_b_Edain-Mod.big")
             End If
             If System.IO.File.Exists("___a999_edain_heros3.0.big") Then
-                Rename("___a999_edain_heros3.0.big", "___a999_edain_heros3.0.big.bak")
+                My.Computer.FileSystem.MoveFile("___a999_edain_heros3.0.big", "___a999_edain_heros3.0.big.bak", True)
             End If
         End If
         If CheckBox1.Checked = False Then
             INI_WriteValueToFile("starter", "Submod", "none", ".\Einstellungen.ini")
             If System.IO.File.Exists("_____Istari-Submod1.0.2_b_Edain-Mod.big") Then
-                Rename("_____Istari-Submod1.0.2_b_Edain-Mod.big", "_____Istari-Submod1.0.2_b_Edain-Mod.big.bak")
+                My.Computer.FileSystem.MoveFile("_____Istari-Submod1.0.2_b_Edain-Mod.big", "_____Istari-Submod1.0.2_b_Edain-Mod.big.bak", True)
             End If
         End If
     End Sub
@@ -105,17 +108,17 @@ Public Class Submods
         If CheckBox2.Checked = True Then
             CheckBox1.Checked = False
             INI_WriteValueToFile("starter", "Submod", "heroes", ".\Einstellungen.ini")
-            If System.IO.File.Exists("___a999_edain_heros3.0.big.bak") And INI_ReadValueFromFile("starter", "aktoderdeakt", "", ".\Einstellungen.ini") = "edain" Then
+            If System.IO.File.Exists("___a999_edain_heros3.0.big.bak") And INI_ReadValueFromFile("starter", "aktoderdeakt", "", ".\Einstellungen.ini") = "edain" And Not System.IO.File.Exists("___a999_edain_heros3.0.big") Then
                 Rename("___a999_edain_heros3.0.big.bak", "___a999_edain_heros3.0.big")
             End If
             If System.IO.File.Exists("_____Istari-Submod1.0.2_b_Edain-Mod.big") Then
-                Rename("_____Istari-Submod1.0.2_b_Edain-Mod.big", "_____Istari-Submod1.0.2_b_Edain-Mod.big.bak")
+                My.Computer.FileSystem.MoveFile("_____Istari-Submod1.0.2_b_Edain-Mod.big", "_____Istari-Submod1.0.2_b_Edain-Mod.big.bak", True)
             End If
         End If
         If CheckBox2.Checked = False Then
             INI_WriteValueToFile("starter", "Submod", "none", ".\Einstellungen.ini")
             If System.IO.File.Exists("___a999_edain_heros3.0.big") Then
-                Rename("___a999_edain_heros3.0.big", "___a999_edain_heros3.0.big.bak")
+                My.Computer.FileSystem.MoveFile("___a999_edain_heros3.0.big", "___a999_edain_heros3.0.big.bak", True)
             End If
         End If
 

@@ -32,6 +32,14 @@ Public Class SubmodsTests
         Assert.False(Submods.CheckBox1.Checked)
         Assert.True(File.Exists(Helden))
         Assert.True(File.Exists(Istari & ".bak"))
+        Programm.Forms.Form1.Close()
+
+        Setze("starter", "Submod", "none")
+        Submods = Seite()
+        Assert.False(Submods.CheckBox2.Checked)
+        Assert.Equal("none", Einstellung("starter", "Submod"))
+        Assert.True(File.Exists(Helden & ".bak"))
+        Assert.False(File.Exists(Helden))
     End Sub
 
     <Fact>
@@ -59,5 +67,13 @@ Public Class SubmodsTests
         Submods.CheckBox1.Checked = False
         Assert.Equal("none", Einstellung("starter", "Submod"))
         Assert.True(File.Exists(Istari & ".bak"))
+
+        File.WriteAllText(Helden, "neu")
+        Submods.CheckBox2.Checked = True
+        Assert.Equal("neu", File.ReadAllText(Helden))
+        Assert.True(File.Exists(Helden & ".bak"))
+        Submods.CheckBox2.Checked = False
+        Assert.False(File.Exists(Helden))
+        Assert.Equal("neu", File.ReadAllText(Helden & ".bak"))
     End Sub
 End Class
