@@ -83,10 +83,10 @@ Public Class Tools
             MeineDateien = Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\Electronic Arts\Electronic Arts\The Lord of the Rings, The Rise of the Witch-king", "UserDataLeafName", "")
         End If
 
-        ' options.ini must exist here. ReadAllLines throws if it is missing, which ends Load at
-        ' this point.
+        ' Without options.ini, as before the game's first start or when no registry value was
+        ' found, the list shows no resolution.
         OptionsPfad = Appdata & "\" & MeineDateien & "\options.ini"
-        For Each temp As String In System.IO.File.ReadAllLines(OptionsPfad)
+        For Each temp As String In If(System.IO.File.Exists(OptionsPfad), System.IO.File.ReadAllLines(OptionsPfad), New String() {})
             ' Contains is case-sensitive despite Option Compare Text. If several lines match, the
             ' last one wins.
             If (temp.Contains("Resolution")) Then
@@ -109,7 +109,8 @@ Public Class Tools
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' Case numbers follow the order of the Items list in the designer, so reordering or adding
-        ' items needs matching cases. Index -1 writes nothing.
+        ' items needs matching cases. Index -1 writes nothing, and neither does a missing options.ini.
+        If Not System.IO.File.Exists(OptionsPfad) Then Exit Sub
         Select Case ComboBox1.SelectedIndex
             Case 0
                 ' The file is read in full before the StreamWriter opens it, because that

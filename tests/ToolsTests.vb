@@ -31,9 +31,14 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
-    Sub Aufloesung_waehlen_ersetzt_ihre_Zeile_in_options_ini()
+    Sub Aufloesung_waehlen_ersetzt_ihre_Zeile_in_options_ini_und_laesst_eine_fehlende_Datei_fehlen()
         Seite().ComboBox1.SelectedIndex = 9
         Assert.Equal(New String() {"AudioLOD = High", "HasSeenLogoMovies = yes", "Resolution = 1920 1080"}, File.ReadAllLines(Optionen))
+        Programm.Forms.Form1.Close()
+
+        File.Delete(Optionen)
+        Seite().ComboBox1.SelectedIndex = 9
+        Assert.False(File.Exists(Optionen))
     End Sub
 
     <Fact>
