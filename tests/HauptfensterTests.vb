@@ -1,4 +1,4 @@
-''' <summary>Jobs 1 to 5: the start and the main window.</summary>
+''' <summary>The start and the main window.</summary>
 Public Class HauptfensterTests
     Inherits Spieltest
 

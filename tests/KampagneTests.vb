@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Jobs 6 to 9: the campaign window, opened from the main window.</summary>
+''' <summary>The campaign window, opened from the main window.</summary>
 Public Class KampagneTests
     Inherits Spieltest
 

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Microsoft.Win32
 
-''' <summary>Jobs 17 to 19: the Multiplayer page, opened from the main window.</summary>
+''' <summary>The Multiplayer page, opened from the main window.</summary>
 Public Class MultiplayerTests
     Inherits Spieltest
 

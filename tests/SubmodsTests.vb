@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Jobs 10 and 11: the Submods page, opened from the main window.</summary>
+''' <summary>The Submods page, opened from the main window.</summary>
 Public Class SubmodsTests
     Inherits Spieltest
 

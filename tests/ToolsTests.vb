@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Microsoft.Win32
 
-''' <summary>Jobs 13 to 16: the Tools page, opened from the main window.</summary>
+''' <summary>The Tools page, opened from the main window.</summary>
 Public Class ToolsTests
     Inherits Spieltest
 

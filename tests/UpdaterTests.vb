@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Jobs 21 and 22: the Updater window, opened from the main window.</summary>
+''' <summary>The Updater window, opened from the main window.</summary>
 Public Class UpdaterTests
     Inherits Spieltest
 
