@@ -74,26 +74,24 @@ Public Class Updater
 
         If PingErgebnis = True Then
 
-            ' Read once: a version missing from the list stays 0 and counts as no update.
-            If Edainversion = 0 OrElse Switchversion = 0 Then
-                Dim MyXmlDocument As New XmlDocument()
-                ' A failed request or unreadable list counts as no connection.
-                Try
-                    MyXmlDocument.Load("http://updateserver.example/updates/edain2/switcher/edswitcher.xml")
-                Catch
-                    PingErgebnis = False
-                End Try
-                Dim MyXmlNodeReader As New XmlNodeReader(MyXmlDocument)
-                While MyXmlNodeReader.Read
-                    If MyXmlNodeReader.GetAttribute("version") = "edain" Then
-                        Edainversion = MyXmlNodeReader.GetAttribute("AktuelleVersionEdain")
-                    End If
+            ' A version missing from the list stays 0 and counts as no update.
+            Dim MyXmlDocument As New XmlDocument()
+            ' A failed request or unreadable list counts as no connection.
+            Try
+                MyXmlDocument.Load("http://updateserver.example/updates/edain2/switcher/edswitcher.xml")
+            Catch
+                PingErgebnis = False
+            End Try
+            Dim MyXmlNodeReader As New XmlNodeReader(MyXmlDocument)
+            While MyXmlNodeReader.Read
+                If MyXmlNodeReader.GetAttribute("version") = "edain" Then
+                    Edainversion = MyXmlNodeReader.GetAttribute("AktuelleVersionEdain")
+                End If
 
-                    If MyXmlNodeReader.GetAttribute("version") = "switcher" Then
-                        Switchversion = MyXmlNodeReader.GetAttribute("AktuelleVersionSwitcher")
-                    End If
-                End While
-            End If
+                If MyXmlNodeReader.GetAttribute("version") = "switcher" Then
+                    Switchversion = MyXmlNodeReader.GetAttribute("AktuelleVersionSwitcher")
+                End If
+            End While
 
         End If
 
@@ -124,8 +122,7 @@ Public Class Updater
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Button1.Enabled = False
         If UpdateVorhanden = True Then
-            Dim ubmenu_verzeichnisName As String = Application.StartupPath & "\Downloads"
-            If My.Computer.FileSystem.DirectoryExists(ubmenu_verzeichnisName) = False Then
+            If My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "\Downloads") = False Then
                 MkDir(Application.StartupPath & "\Downloads")
             End If
 
